@@ -1,0 +1,55 @@
+Imports System
+
+Public Class [Global]
+	Inherits System.Web.HttpApplication
+#Region " Component Designer Generated Code "
+
+	''' <summary>
+	''' HttpApplication instances are pooled, so this constructor can run many times; one-time
+	''' setup belongs in Application_Start.
+	''' </summary>
+	Public Sub New()
+		MyBase.New()
+		InitializeComponent()
+	End Sub
+
+	'NOTE: The following procedure is required by the Web Form Designer
+	'It can be modified using the Web Form Designer.  
+	'Do not modify it using the code editor.
+	Private Sub InitializeComponent()
+	End Sub
+
+#End Region
+
+	Sub Application_Start(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when the application is started
+	End Sub
+
+	Sub Session_Start(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when the session is started
+	End Sub
+
+	Sub Application_BeginRequest(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires at the beginning of each request
+	End Sub
+
+	Sub Application_AuthenticateRequest(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires upon attempting to authenticate the use
+	End Sub
+
+	Sub Application_Error(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when an error occurs
+	End Sub
+
+	''' <summary>
+	''' Raised only when session state is in-process; other session modes never call it.
+	''' </summary>
+	Sub Session_End(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when the session ends
+	End Sub
+
+	Sub Application_End(ByVal sender As Object, ByVal e As EventArgs)
+		' Fires when the application ends
+	End Sub
+
+End Class
