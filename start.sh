@@ -3,6 +3,7 @@
 # until stopped; the FastCGI server listens on 127.0.0.1:PORT+1.
 root=$(cd "$(dirname "$0")" && pwd)
 port=${1:-${PORT:-8080}}
+fcgi=$((port + 1))
 tmp=$(mktemp -d)
 cat > "$tmp/nginx.conf" <<CONF
 pid $tmp/nginx.pid;
@@ -14,12 +15,12 @@ http {
     location / {
       include /etc/nginx/fastcgi_params;
       fastcgi_param SCRIPT_FILENAME \$document_root\$fastcgi_script_name;
-      fastcgi_pass 127.0.0.1:$((port + 1));
+      fastcgi_pass 127.0.0.1:$fcgi;
     }
   }
 }
 CONF
-PATH="$root/stubs:$PATH" fastcgi-mono-server4 /applications=/:"$root/src" /socket=tcp:127.0.0.1:$((port + 1)) &
+PATH="$root/stubs:$PATH" fastcgi-mono-server4 /applications=/:"$root/src" /socket=tcp:127.0.0.1:$fcgi &
 nginx -c "$tmp/nginx.conf" -p "$tmp" -e stderr -g 'daemon off;' &
 trap 'kill $(jobs -p) 2>/dev/null; rm -rf "$tmp"' EXIT
 trap 'exit 0' INT TERM
