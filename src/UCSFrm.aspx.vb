@@ -21,8 +21,7 @@ Public Class ucForm
     End Sub
 
     ''' <summary>
-    ''' Posted text is restored before Click runs, so each read uses the user's entries. One bad
-    ''' copy throws and leaves the later labels unchanged.
+    ''' Posted text is restored before Click runs, so each read uses the user's entries.
     ''' </summary>
     Private Sub btnTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTest.Click
         lblUc1.Text = UcText1.Text

@@ -20,16 +20,24 @@ Public Class ucText
 
     End Sub
     ''' <summary>
-    ''' Reading this recomputes the three result labels and returns no value. CDbl throws on blank
-    ''' or non-numeric input.
+    ''' Reading this recomputes the three result labels and returns them. Blank or non-numeric input
+    ''' clears them and returns a message instead.
     ''' </summary>
     Public ReadOnly Property [Text]()
         Get
             lblDimension.Text = 16
             ' With dimension 16, energy 2 and length 3: Res1 = 35, Res2 = 22, Res3 = 4.
-            lblRes1.Text = CDbl(lblDimension.Text) * CDbl(txtEnergy.Text) + CDbl(txtLength.Text)
-            lblRes2.Text = CDbl(lblDimension.Text) + CDbl(txtEnergy.Text) * CDbl(txtLength.Text)
-            lblRes3.Text = CDbl(lblDimension.Text) - CDbl(txtLength.Text) * 4
+            Try
+                lblRes1.Text = CDbl(lblDimension.Text) * CDbl(txtEnergy.Text) + CDbl(txtLength.Text)
+                lblRes2.Text = CDbl(lblDimension.Text) + CDbl(txtEnergy.Text) * CDbl(txtLength.Text)
+                lblRes3.Text = CDbl(lblDimension.Text) - CDbl(txtLength.Text) * 4
+            Catch ex As InvalidCastException
+                lblRes1.Text = ""
+                lblRes2.Text = ""
+                lblRes3.Text = ""
+                Return "Energy and Length must be numbers"
+            End Try
+            Return lblRes1.Text & ", " & lblRes2.Text & ", " & lblRes3.Text
         End Get
     End Property
 

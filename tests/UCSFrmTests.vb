@@ -32,12 +32,18 @@ Public Class UCSFrmTests
             Dim shown = From label In {"lblDimension", "lblRes1", "lblRes2", "lblRes3"}
                         Select Regex.Match(page, $"id=""UcText{group}_{label}"">([^<]*)<").Groups(1).Value
             Assert.Equal(expected(i - 1), shown)
+            Assert.Contains($"<span id=""lblUc{group}"">{expected(i - 1)(1)}, {expected(i - 1)(2)}, {expected(i - 1)(3)}</span>", page)
         Next
     End Sub
 
     <Fact>
-    Public Sub NonNumericEntryGivesTheHostsErrorResponse()
-        Dim response = PostTest("2", "3", "4", "5", "x", "6", "7", "8")
-        Assert.Equal(HttpStatusCode.InternalServerError, response.StatusCode)
+    Public Sub BlankOrNonNumericEntryShowsAMessageAndTheOtherGroupsStillShowTheirResults()
+        Dim response = PostTest("2", "3", "", "5", "x", "6", "7", "8")
+        Dim page = response.Content.ReadAsStringAsync().Result
+        Assert.Equal(HttpStatusCode.OK, response.StatusCode)
+        Assert.Contains("<span id=""UcText2_lblRes1""></span>", page)
+        Assert.Contains("<span id=""lblUc2"">Energy and Length must be numbers</span>", page)
+        Assert.Contains("<span id=""lblUc3"">Energy and Length must be numbers</span>", page)
+        Assert.Contains("<span id=""lblUc4"">120, 72, -16</span>", page)
     End Sub
 End Class
